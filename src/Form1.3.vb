@@ -22,9 +22,9 @@ Partial Public Class Form1
             GC.Collect()
 
             'Sternendatei laden, um Objektname und Datum zu entnehmen
-            DateienÖffnen(SpekDateien)
+            Datei.DateienÖffnen(SpekDateien)
 
-            Text2Öffnen(SpekDateien(0), xs, ys, Dezimalzeichen)
+            Datei.Text2Öffnen(SpekDateien(0), xs, ys, Dezimalzeichen)
 
 
             n = xs.GetUpperBound(0)
@@ -140,7 +140,7 @@ Partial Public Class Form1
     Private Sub cmdOpenTemplate_Click(sender As Object, e As EventArgs) Handles cmdOpenTemplate.Click
 
         GC.Collect()
-        DateiÖffnen(FileT)
+        Datei.DateiÖffnen(FileT)
         TemplateÖffnen()
 
     End Sub
