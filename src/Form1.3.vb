@@ -54,7 +54,7 @@ Partial Public Class Form1
             For i = 0 To maxData
                 ChartSpektrum.Series("ChartSpektrumSeries1").Points.AddXY(xs(i * dataInterval), ys(i * dataInterval))
             Next i
-            array = SpekDateien(0).Split("\"c)
+            array = SpekDateien(0).Split("\"c, "/"c)
             ' The part after the last backslash is shown in the status bar and reused below for
             ' date and object parsing.
             ToolStripStatusLabel2.Text = array(array.Count - 1)

@@ -49,7 +49,7 @@ Partial Public Class Form1
             TabControl1.SelectedIndex = 1
             ' Keeps only the part after the last backslash; it is shown in the status bar and
             ' parsed below.
-            dateiname = FileT.Split("\")
+            dateiname = FileT.Split("\"c, "/"c)
             ToolStripStatusLabel4.Text = (dateiname(dateiname.Count - 1))
             TabControl1.SelectedIndex = 1
 

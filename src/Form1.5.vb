@@ -671,7 +671,7 @@ Partial Public Class Form1
 
             Try
 
-                words = SpekDateien(i).Split("\")
+                words = SpekDateien(i).Split("\"c, "/"c)
                 Dateiname = words(words.Count - 1)
 
                 'Datum aus dem Dateinamen auslesen
@@ -699,7 +699,7 @@ Partial Public Class Form1
                     DatumStr = Dateiname.Substring(ReturnedText, 4) & "." & Dateiname.Substring(ReturnedText + 5, 2) & "." & Dateiname.Substring(ReturnedText + 8, 2)
                     ZeitStr = Dateiname.Substring(ReturnedText + 11, 2) & ":" & Dateiname.Substring(ReturnedText + 14, 2) & ":" & Dateiname.Substring(ReturnedText + 17, 2)
 
-                    EingabeSpekDatum.Text = DatumStr
+                    EingabeSpekDatum.Value = DatumStr
                     EingabeSpekZeit.Text = ZeitStr
 
                 End If
