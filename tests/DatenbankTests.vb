@@ -54,7 +54,8 @@ Public Class DatenbankTests
             S.Klick(S.F.cmdSpekDeleteObject)
             Assert.Equal(2, S.F.cbxSpekObject.Items.Count)
             S.Klick(S.F.cmdSpekDeleteObject)
-            Assert.Equal("Datensatz gelöscht", S.Meldungen.Last())
+            Assert.Contains("Datensatz gelöscht", S.Meldungen)
+            Assert.Equal({"Deneb"}, S.F.cbxTempObject.Items.Cast(Of Object).ToArray())
             S.F.cbxTempObject.Text = "Deneb"
             S.Klick(S.F.cmdTempDeleteObject)
             Assert.Equal(0, S.F.cbxSpekObject.Items.Count)
