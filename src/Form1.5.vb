@@ -669,6 +669,10 @@ Partial Public Class Form1
 
         For i As Integer = 0 To AnzahlDateien
 
+            ' Mono's controls are not thread-safe, and Windows hands such calls to the control's own
+            ' thread; so each file's work is handed there. Stop, or a peak at the window edge,
+            ' aborts this thread in between, and no result line follows.
+            Invoke(New MethodInvoker(Sub()
             Try
 
                 words = SpekDateien(i).Split("\"c, "/"c)
@@ -731,14 +735,17 @@ Partial Public Class Form1
             ' Loading is outside the Try, so a read error ends the thread.
             Datei.Text2Öffnen(SpekDateien(i), xs, ys, Dezimalzeichen)
             Berechnung()
+                                     End Sub))
 
+            Invoke(New MethodInvoker(Sub()
             Results(CatchedText)
             txtResults.AppendText(CatchedText)
 
             ToolStripStatusLabel2.Text = Dateiname
+                                     End Sub))
         Next
 
-        Sort()
+        Invoke(New MethodInvoker(AddressOf Sort))
 
     End Sub
 

@@ -4,18 +4,10 @@
 <Collection("Form1")>
 Public Class DatenbankTests
 
-    Private Shared Function Datenbank_oeffnen(S As Sitzung) As String
-        Dim Datei As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Datenbank.mdb"), Datei)
-        S.Dateien(Datei)
-        S.Klick(S.F.cmdOpenSpekDaten)
-        Return Datei
-    End Function
-
     <Fact>
     Public Sub Objekte_hinzufuegen_auswaehlen_aendern_loeschen()
         Using S As New Sitzung()
-            Datenbank_oeffnen(S)
+            S.DatenbankOeffnen()
             Assert.Equal("database not found", S.Meldungen.Last())
 
             S.F.cbxSpekObject.Text = "Vega"
@@ -65,7 +57,7 @@ Public Class DatenbankTests
     <Fact>
     Public Sub Beobachtungsorte_hinzufuegen_auswaehlen_aendern_loeschen()
         Using S As New Sitzung()
-            Datenbank_oeffnen(S)
+            S.DatenbankOeffnen()
             S.F.cbxSpekObserver.Text = "Sonneberg"
             S.F.txtSpekLongGrad.Text = "11" : S.F.txtSpekLongMinute.Text = "11" : S.F.txtSpekLongSekunde.Text = "24"
             S.F.txtSpekLatGrad.Text = "50" : S.F.txtSpekLatMinute.Text = "22" : S.F.txtSpekLatSekunde.Text = "43.5"
@@ -104,7 +96,7 @@ Public Class DatenbankTests
     <Fact>
     Public Sub Ein_Feld_ohne_Zahl_zeigt_die_Meldung_und_schreibt_nichts()
         Using S As New Sitzung()
-            Datenbank_oeffnen(S)
+            S.DatenbankOeffnen()
             S.F.cbxSpekObject.Text = "Vega"
             S.F.txtSpekRekStunde.Text = ""
             S.Klick(S.F.cmdSpekAddObject)

@@ -43,6 +43,16 @@ Friend Class Sitzung
         Dateien(1, Namen)
     End Sub
 
+    ''' <summary>
+    ''' Opens a fresh copy of the shipped database with "Open database".
+    ''' </summary>
+    Public Sub DatenbankOeffnen()
+        Dim Datei As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Datenbank.mdb"), Datei)
+        Dateien(Datei)
+        Klick(F.cmdOpenSpekDaten)
+    End Sub
+
     Public Sub Klick(Knopf As Button)
         GetType(Button).GetMethod("OnClick", Alle).Invoke(Knopf, {EventArgs.Empty})
         Pumpen()
