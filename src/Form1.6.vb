@@ -525,7 +525,7 @@ Partial Public Class Form1
             fs = New FileStream(sfdSaveResults.FileName, FileMode.Create)
             Dim sw As New StreamWriter(fs)
             txtResults.SelectAll()
-            sw.WriteLine(txtResults.SelectedText)
+            sw.WriteLine(txtResults.Text)
             sw.Close()
         Catch ex As Exception
 

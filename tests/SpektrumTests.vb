@@ -188,14 +188,18 @@ Public Class SpektrumTests
     <Fact>
     Public Sub Ergebnisse_speichern_und_wieder_oeffnen()
         Using S As New Sitzung()
-            S.F.txtResults.Text = "2460116.5; 12.3; " & vbLf & "2460117.5; 14.1; " & vbLf
+            TemplateOeffnen(S)
+            S.Dateien(Spektrum("Vega2023-06-21-00-00-00.dat", 10), Spektrum("Vega2023-06-22-00-00-00.dat", 10))
+            S.Klick(S.F.cmdOpenSpectrum)
+            StartCC(S)
+            Dim Zeilen() As String = S.F.txtResults.Lines.Take(2).ToArray()
             Dim Datei As String = Path.Combine(Ordner, "results.txt")
             S.Dateien(Datei)
             S.Klick(S.F.cmdSaveResults)
             S.F.txtResults.Clear()
             S.Dateien(Datei)
             S.Klick(S.F.cmdOpenResults)
-            Assert.Equal({"2460116.5; 12.3; ", "2460117.5; 14.1; "}, S.F.txtResults.Text.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries))
+            Assert.Equal(Zeilen, S.F.txtResults.Text.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries))
         End Using
     End Sub
 
