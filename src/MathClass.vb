@@ -15,7 +15,7 @@ Public Class MathClass
     ''' </summary>
     Public Function GradRad(ByVal Grad As String, ByVal Minute As String, ByVal Sekunde As String) As Double
         Dim Winkel As Double = Math.Abs(CDbl(Grad)) + CDbl(Minute) / 60 + CDbl(Sekunde) / 3600
-        If CDbl(Grad) < 0 OrElse Grad.Trim().StartsWith("-") Then
+        If Grad.Trim().StartsWith("-") Then
             Winkel = -Winkel
         End If
         Return Rad(Winkel)
