@@ -62,11 +62,6 @@ Friend Class Sitzung
         Return GetType(Form1).GetField(Name, Alle).GetValue(F)
     End Function
 
-    Public Sub Rufen(Name As String)
-        GetType(Form1).GetMethod(Name, Alle).Invoke(F, Nothing)
-        Pumpen()
-    End Sub
-
     Public Sub Pumpen(Optional Millisekunden As Integer = 100)
         Dim Ende As Date = Now.AddMilliseconds(Millisekunden)
         Do

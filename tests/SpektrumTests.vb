@@ -64,7 +64,7 @@ Public Class SpektrumTests
     End Sub
 
     <Fact>
-    Public Sub TemplateOeffnen_zeichnet_es_und_findet_das_Objekt()
+    Public Sub Template_oeffnen_zeichnet_es_und_findet_das_Objekt()
         Using S As New Sitzung()
             S.DatenbankOeffnen()
             S.F.cbxSpekObject.Text = "Deneb"
