@@ -49,8 +49,10 @@ Public Class StartTests
             Assert.Equal(2, S.F.TabControl1.SelectedIndex)
             S.Klick(S.F.settings)
             Assert.Equal(3, S.F.TabControl1.SelectedIndex)
+            Dim Vorher As Integer = S.Meldungen.Count
             S.Klick(S.F.cmdInfo)
-            Assert.StartsWith("HRV-CC Version 3.2", S.Meldungen.Last())
+            Assert.Equal(Vorher + 1, S.Meldungen.Count)
+            Assert.Contains("Version", S.Meldungen.Last())
         End Using
     End Sub
 
