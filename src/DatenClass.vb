@@ -46,8 +46,8 @@ Public Class DatenClass
     End Sub
 
     ''' <summary>
-    ''' One value per line, formatted with the current culture. After Cancel, FileName is empty, so
-    ''' the FileStream constructor throws and the empty Catch ends the method with no file written.
+    ''' One value per line, formatted with the current culture. Cancel ends the method with no file
+    ''' written; a write error is shown.
     ''' </summary>
     Public Sub Text1Speichern(ByVal zeile() As Double)
         Dim Speichern As SaveFileDialog
@@ -64,6 +64,7 @@ Public Class DatenClass
             MessageBox.Show("Speichern unter: " & Speichern.FileName)
         Else
             MessageBox.Show("Abbruch")
+            Exit Sub
         End If
         ' An empty array gives n = -1, so an empty file is created.
         n = zeile.GetUpperBound(0)
@@ -77,6 +78,8 @@ Public Class DatenClass
             ' Closing the writer also closes fstr.
             mywriter.Close()
         Catch ex As Exception
+            If fstr IsNot Nothing Then fstr.Close()
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -98,6 +101,7 @@ Public Class DatenClass
             MessageBox.Show("Speichern unter: " & Speichern.FileName)
         Else
             MessageBox.Show("Abbruch")
+            Exit Sub
         End If
         n = x.GetUpperBound(0)
         ' Datei schreiben
@@ -111,6 +115,8 @@ Public Class DatenClass
             Next
             mywriter.Close()
         Catch ex As Exception
+            If fstr IsNot Nothing Then fstr.Close()
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub

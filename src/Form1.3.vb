@@ -34,11 +34,12 @@ Partial Public Class Form1
             maxData = n
             dataInterval = 1
             ' Very large spectra are thinned to about 100,000 points by plotting every
-            ' dataInterval-th sample. Truncating keeps maxData * dataInterval at or below n. For
-            ' example, n = 300,000 gives an interval of 3 and samples 0, 3, … 300,000.
+            ' dataInterval-th sample. The interval is rounded up so the points span the whole
+            ' spectrum, and truncating keeps maxData * dataInterval at or below n. For example,
+            ' n = 150,000 gives an interval of 2 and samples 0, 2, … 150,000.
             If n > 100000 Then
-                maxData = 100000
-                dataInterval = Truncate(n / 100000)
+                dataInterval = Ceiling(n / 100000)
+                maxData = Truncate(n / dataInterval)
             End If
 
             ' Both series are cleared before plotting. Only Series1 is refilled here.

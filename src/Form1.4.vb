@@ -33,12 +33,13 @@ Partial Public Class Form1
             AnzahlTemp = NPointsT
             Dim invfaktorTemp As Integer = 1
             ' Caps the plot at about 100000 points by taking every n-th sample. Example: an upper
-            ' bound of 250000 gives a step of 2 and plots indices 0, 2, ... 200000. The highest
-            ' index, AnzMax * step, never passes the upper bound because Fix rounds down.
+            ' bound of 250000 gives a step of 3 and plots indices 0, 3, ... 249999. The step is
+            ' rounded up so the samples span the whole file, and the highest index, AnzahlTemp *
+            ' step, never passes the upper bound because Fix rounds down.
             Dim AnzMax As Integer = 100000
             If NPointsT > AnzMax Then
-                AnzahlTemp = AnzMax
-                invfaktorTemp = Fix(NPointsT / AnzMax)
+                invfaktorTemp = Math.Ceiling(NPointsT / AnzMax)
+                AnzahlTemp = Fix(NPointsT / invfaktorTemp)
             End If
             ' Both template series are cleared so a new file does not add to the previous curve.
             ChartSpektrum.Series("ChartTemplateSeries1").Points.Clear()
@@ -130,15 +131,15 @@ Partial Public Class Form1
     '*******************************
 
     Private Function DBZahl(ByVal Wert As String) As Double
-        ' Parses with the invariant culture, so '.' is the decimal mark whatever the Windows
-        ' locale. Empty text or a comma decimal throws FormatException; the calling handlers show
-        ' its message and skip the write.
-        Return Double.Parse(Wert, NumberStyles.Float, CultureInfo.InvariantCulture)
+        ' Parses with the current culture, the one the loaded values are shown in and the
+        ' calculation reads. Empty text or another decimal mark throws FormatException; the
+        ' calling handlers show its message and skip the write.
+        Return Double.Parse(Wert, NumberStyles.Float, CultureInfo.CurrentCulture)
     End Function
 
     ''' <summary>
-    ''' Reloads the target list from the Objekt table and restores both combo texts from the indices
-    ''' saved by the selection handlers.
+    ''' Reloads the target list from the Objekt table and restores both combo texts as they were
+    ''' before; the sorted list may have shifted under the indices saved by the selection handlers.
     ''' </summary>
     Private Sub DBAnzeigenObjekt()
 
@@ -148,6 +149,8 @@ Partial Public Class Form1
         cmd.Connection = con
 
         Try
+            Dim SpekName As String = cbxSpekObject.Text
+            Dim TempName As String = cbxTempObject.Text
             con.Open()
             cmd.CommandText = "select * from Objekt order by Name"
             ' cmd is reused by the selection and edit handlers. Clearing leftover parameters keeps
@@ -156,10 +159,11 @@ Partial Public Class Form1
             DBAusgabeObjekt()
             con.Close()
 
-            cbxSpekObject.Text = ArrayName(SpekObjekt)
-            cbxTempObject.Text = ArrayName(TempObjekt)
+            cbxSpekObject.Text = SpekName
+            cbxTempObject.Text = TempName
 
         Catch ex As Exception
+            con.Close()
             MessageBox.Show("database not found")
         End Try
 
@@ -195,16 +199,19 @@ Partial Public Class Form1
         cmd1.Connection = con
 
         Try
+            Dim SpekName As String = cbxSpekObserver.Text
+            Dim TempName As String = cbxTempObserver.Text
             con.Open()
             cmd1.CommandText = "select * from Beobachtungsort order by Ort"
             cmd1.Parameters.Clear()
             DBAusgabeObserver()
             con.Close()
 
-            cbxSpekObserver.Text = ArrayOrt(SpekObserver)
-            cbxTempObserver.Text = ArrayOrt(TempObserver)
+            cbxSpekObserver.Text = SpekName
+            cbxTempObserver.Text = TempName
 
         Catch
+            con.Close()
 
         End Try
 

@@ -474,6 +474,9 @@ Partial Public Class Form1
         Ber_rv_template = txtEingabeTempRV.Text
         txtRVTemplate.Text = Ber_rv_template
 
+        ' Until the correlation below succeeds, no earlier result may stand for this file.
+        txtAusgabeCC.Text = "Data input error!"
+        txtAusgabeRV.Text = "Data input error!"
         Bereich()
 
         ToolStripStatusLabel6.Text = (minX & " - " & maxX)
@@ -635,7 +638,8 @@ Partial Public Class Form1
             txtAusgabeRV.Text = ausgabeRV
             ToolStripStatusLabel8.Text = resolution
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
             TabControl2.SelectedIndex = 0
 
         End Try
@@ -732,9 +736,16 @@ Partial Public Class Form1
             End Try
 
 
-            ' Loading is outside the Try, so a read error ends the thread.
-            Datei.Text2Öffnen(SpekDateien(i), xs, ys, Dezimalzeichen)
-            Berechnung()
+            ' Loading is outside the Try above; an error in loading or evaluating the file is
+            ' shown and ends the thread, as Stop does.
+            Try
+                Datei.Text2Öffnen(SpekDateien(i), xs, ys, Dezimalzeichen)
+                Berechnung()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+                Me.Cursor = Cursors.Default
+                Aufgabe.Abort()
+            End Try
                                      End Sub))
 
             Invoke(New MethodInvoker(Sub()

@@ -49,6 +49,7 @@ Partial Public Class Form1
                 Me.Cursor = Cursors.Default
                 TabControl2.SelectedIndex = 0
                 TabControl1.SelectedIndex = 2
+                Exit Sub
             End If
 
             TabControl2.SelectedIndex = 0
@@ -322,9 +323,12 @@ Partial Public Class Form1
         My.Settings.rbResolution01 = rbResolution01.Checked
         My.Settings.rbResolution001 = rbResolution001.Checked
         My.Settings.rbResolution0001 = rbResolution0001.Checked
-        ' txtPoints must hold a number in the current culture. Otherwise this throws before Save
-        ' and none of the settings are stored.
-        My.Settings.points = Convert.ToDouble(txtPoints.Text)
+        ' txtPoints must hold a number in the current culture. Otherwise the saved value stays
+        ' and the other settings are still stored.
+        Try
+            My.Settings.points = Convert.ToDouble(txtPoints.Text)
+        Catch ex As Exception
+        End Try
         My.Settings.velocityrange = txtVelocityRange.Text
         My.Settings.radiobutton1 = RadioButton1.Checked
         My.Settings.radiobutton2 = RadioButton2.Checked
@@ -384,10 +388,10 @@ Partial Public Class Form1
             MessageBox.Show("Speichern unter: " & sfdSaveProject.FileName)
         Else
             MessageBox.Show("Abbruch")
+            Exit Sub
         End If
 
-        ' After a cancel, FileName is empty, the FileStream constructor throws, and nothing is
-        ' written.
+        ' After a cancel nothing is written; a write error is shown.
         Try
             fs = New FileStream(sfdSaveProject.FileName, FileMode.Create)
             Dim sw As New StreamWriter(fs)
@@ -433,7 +437,7 @@ Partial Public Class Form1
             sw.WriteLine(FileT)
             sw.Close()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub cmdOpenProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpenProject.Click
@@ -446,6 +450,7 @@ Partial Public Class Form1
             FileP = ofdOpenProject.FileName
         Else
             MessageBox.Show("Abbruch")
+            Exit Sub
         End If
 
         Try
@@ -505,7 +510,8 @@ Partial Public Class Form1
             TemplateÖffnen()
 
         Catch ex As Exception
-
+            If fs IsNot Nothing Then fs.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -519,6 +525,7 @@ Partial Public Class Form1
             MessageBox.Show("Speichern unter: " & sfdSaveResults.FileName)
         Else
             MessageBox.Show("Abbruch")
+            Exit Sub
         End If
 
         Try
@@ -528,7 +535,7 @@ Partial Public Class Form1
             sw.WriteLine(txtResults.Text)
             sw.Close()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub cmdOpenResults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpenResults.Click
@@ -542,6 +549,7 @@ Partial Public Class Form1
             FileR = ofdOpenResults.FileName
         Else
             MessageBox.Show("Abbruch")
+            Exit Sub
         End If
 
         Dim Temp As String = ""
@@ -571,7 +579,7 @@ Partial Public Class Form1
     End Sub
     Private Sub cmdSaveFunction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveFunction.Click
         Dim enlage As Double = TabControl2.Width
-        ChartSpektrum.Width = enlage - 20
+        ChartCC.Width = enlage - 20
         SaveChart(ChartCC)
     End Sub
     ''' <summary>

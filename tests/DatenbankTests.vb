@@ -8,7 +8,7 @@ Public Class DatenbankTests
     Public Sub Objekte_hinzufuegen_auswaehlen_aendern_loeschen()
         Using S As New Sitzung()
             S.DatenbankOeffnen()
-            Assert.Equal("database not found", S.Meldungen.Last())
+            Assert.Equal({"database not found"}, S.Meldungen)
 
             S.F.cbxSpekObject.Text = "Vega"
             S.F.txtSpekRekStunde.Text = "18" : S.F.txtSpekRekMinute.Text = "36" : S.F.txtSpekRekSekunde.Text = "56.3"
@@ -23,6 +23,8 @@ Public Class DatenbankTests
             S.Klick(S.F.cmdTempAddObject)
             Assert.Equal({"Deneb", "Vega"}, S.F.cbxSpekObject.Items.Cast(Of Object).ToArray())
             Assert.Equal(2, S.F.cbxTempObject.Items.Count)
+            Assert.Equal("Vega", S.F.cbxSpekObject.Text)
+            Assert.Equal("18", S.F.txtSpekRekStunde.Text)
 
             S.F.cbxSpekObject.SelectedIndex = 1
             Assert.Equal("56.3", S.F.txtSpekRekSekunde.Text)
@@ -41,12 +43,25 @@ Public Class DatenbankTests
             Assert.Equal("10.35", S.F.txtSpekDekSekunde.Text)
             Assert.Equal("-1", S.F.txtSpekDekGrad.Text)
 
+            ' Under a comma locale the loaded values go back as they are shown.
+            Dim Kultur As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            Try
+                S.F.cbxSpekObject.SelectedIndex = 0
+                S.F.cbxSpekObject.SelectedIndex = 1
+                Assert.Equal("56,3", S.F.txtSpekRekSekunde.Text)
+                S.Klick(S.F.cmdSpekEditObject)
+                Assert.Equal("Datensatz geändert", S.Meldungen.Last())
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = Kultur
+            End Try
+
             S.F.cbxSpekObject.Text = "Vega"
             S.Antwort(DialogResult.No)
             S.Klick(S.F.cmdSpekDeleteObject)
             Assert.Equal(2, S.F.cbxSpekObject.Items.Count)
             S.Klick(S.F.cmdSpekDeleteObject)
-            Assert.Contains("Datensatz gelöscht", S.Meldungen)
+            Assert.Equal("Datensatz gelöscht", S.Meldungen.Last())
             Assert.Equal({"Deneb"}, S.F.cbxTempObject.Items.Cast(Of Object).ToArray())
             S.F.cbxTempObject.Text = "Deneb"
             S.Klick(S.F.cmdTempDeleteObject)
@@ -67,6 +82,7 @@ Public Class DatenbankTests
             S.F.txtTempLatGrad.Text = "49" : S.F.txtTempLatMinute.Text = "53" : S.F.txtTempLatSekunde.Text = "6"
             S.Klick(S.F.cmdTempAddObserver)
             Assert.Equal({"Bamberg", "Sonneberg"}, S.F.cbxTempObserver.Items.Cast(Of Object).ToArray())
+            Assert.Equal("Sonneberg", S.F.cbxSpekObserver.Text)
 
             S.F.cbxSpekObserver.SelectedIndex = 1
             Assert.Equal("43.5", S.F.txtSpekLatSekunde.Text)

@@ -30,6 +30,15 @@ Public Class SpektrumTests
         Return Datei
     End Function
 
+    ''' <summary>
+    ''' 150,001 samples, more than the 100,001 that a chart takes unthinned; the last is at 150000.
+    ''' </summary>
+    Private Function Lang(Name As String) As String
+        Dim Datei As String = Path.Combine(Ordner, Name)
+        File.WriteAllLines(Datei, Enumerable.Range(0, 150001).Select(Function(i) i & " 1"))
+        Return Datei
+    End Function
+
     Private Shared Function Punkte(S As Sitzung, Reihe As String) As DataVisualization.Charting.DataPoint()
         Dim Liste As DataVisualization.Charting.DataPointCollection = S.F.ChartSpektrum.Series(Reihe).Points
         Return Enumerable.Range(0, Liste.Count).Select(Function(i) Liste(i)).ToArray()
@@ -60,6 +69,10 @@ Public Class SpektrumTests
             Assert.Equal(New TimeSpan(22, 15, 30), S.F.EingabeSpekZeit.Value.TimeOfDay)
             Assert.Equal("Vega", S.F.cbxSpekObject.Text)
             Assert.Equal(2, DirectCast(S.Feld("SpekDateien"), String()).Length)
+
+            S.Dateien(Lang("Vega2023-05-16-00-00-00.dat"))
+            S.Klick(S.F.cmdOpenSpectrum)
+            Assert.Equal(150000, Punkte(S, "ChartSpektrumSeries1").Last().XValue)
         End Using
     End Sub
 
@@ -75,6 +88,10 @@ Public Class SpektrumTests
             Assert.Equal("Deneb2011-09-13-21-30-00.dat", S.F.ToolStripStatusLabel4.Text)
             Assert.Equal("Deneb", S.F.cbxTempObject.Text)
             Assert.Equal(New Date(2011, 9, 13), S.F.EingabeSpekDatum.Value.Date)
+
+            S.Dateien(Lang("Deneb2011-09-14-00-00-00.dat"))
+            S.Klick(S.F.cmdOpenTemplate)
+            Assert.Equal(150000, Punkte(S, "ChartTemplateSeries1").Last().XValue)
         End Using
     End Sub
 
@@ -161,6 +178,21 @@ Public Class SpektrumTests
             Assert.Equal("increase value in 'Velocity range of the correlation' ", S.Meldungen.Last())
             Assert.Equal(Color.OrangeRed, S.F.cmdStop.BackColor)
             Assert.Equal("", S.F.txtResults.Text)
+
+            ' A file whose evaluation throws is shown and ends the batch, not the program.
+            S.F.txtEingabeTempRV.Text = ""
+            StartCC(S)
+            Assert.Contains("Double", S.Meldungen.Last())
+            Assert.Equal("", S.F.txtResults.Text)
+
+            ' A failed correlation leaves no earlier result for the file.
+            S.F.txtEingabeTempRV.Text = "0"
+            S.F.txtPoints.Text = "x"
+            S.Dateien(Spektrum("Vega2023-06-21-00-00-00.dat", 10))
+            S.Klick(S.F.cmdOpenSpectrum)
+            StartCC(S)
+            Assert.Contains("Integer", S.Meldungen.Last())
+            Assert.Contains("Data input error!", S.F.txtResults.Text)
         End Using
     End Sub
 
@@ -200,6 +232,15 @@ Public Class SpektrumTests
             S.Dateien(Datei)
             S.Klick(S.F.cmdOpenResults)
             Assert.Equal(Zeilen, S.F.txtResults.Text.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries))
+
+            ' Cancel opens nothing; a file that can't be written is reported.
+            S.F.txtResults.Clear()
+            S.Klick(S.F.cmdOpenResults)
+            Assert.Equal("", S.F.txtResults.Text)
+            Dim Anzahl As Integer = S.Meldungen.Count
+            S.Dateien(Path.Combine(Ordner, "fehlt", "results.txt"))
+            S.Klick(S.F.cmdSaveResults)
+            Assert.Equal(Anzahl + 2, S.Meldungen.Count)
         End Using
     End Sub
 
@@ -227,6 +268,10 @@ Public Class SpektrumTests
             S.F.ChkHRV.Checked = False
             S.Dateien(Datei)
             S.Klick(S.F.cmdSaveProject)
+            Dim Anzahl As Integer = S.Meldungen.Count
+            S.Dateien(Path.Combine(Ordner, "fehlt", "test.prj"))
+            S.Klick(S.F.cmdSaveProject)
+            Assert.Equal(Anzahl + 2, S.Meldungen.Count)
         End Using
         Assert.Equal(30, File.ReadAllLines(Datei).Length)
 
@@ -250,6 +295,11 @@ Public Class SpektrumTests
             Assert.False(S.F.ChkHRV.Checked)
             Assert.Equal(Template, S.Feld("FileT"))
             Assert.Equal(301, Punkte(S, "ChartTemplateSeries1").Length)
+
+            ' Cancel leaves the fields as they are now.
+            S.F.txtPoints.Text = "7"
+            S.Klick(S.F.cmdOpenProject)
+            Assert.Equal("7", S.F.txtPoints.Text)
         End Using
     End Sub
 

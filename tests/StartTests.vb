@@ -14,6 +14,7 @@ Public Class StartTests
             S.F.txtFromSpectralRegion.Text = "6510"
             S.F.rbResolution01.Checked = True
             S.F.ChkDate.Checked = True
+            S.F.txtPoints.Text = "x"
         End Using
         Global.HRV_CC_3.My.MySettings.Default.Reload()
         Using S As New Sitzung(Neu:=False)
