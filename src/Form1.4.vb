@@ -139,7 +139,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Reloads the target list from the Objekt table and restores both combo texts as they were
-    ''' before; the sorted list may have shifted under the indices saved by the selection handlers.
+    ''' before, so a selection keeps its name when the sorted list shifts.
     ''' </summary>
     Private Sub DBAnzeigenObjekt()
 
@@ -266,9 +266,6 @@ Partial Public Class Form1
             ' message is shown.
             reader.Read()
 
-            ' Stored so DBAnzeigenObjekt can restore this selection after a reload.
-            TempObjekt = cbxTempObject.SelectedIndex
-
             txtTempRekStunde.Text = reader("Rekh")
             txtTempRekMinute.Text = reader("Rekm")
             txtTempRekSekunde.Text = reader("Reks")
@@ -291,9 +288,6 @@ Partial Public Class Form1
             con.Open()
             reader = cmd.ExecuteReader()
             reader.Read()
-
-            ' Stored so DBAnzeigenObjekt can restore this selection after a reload.
-            SpekObjekt = cbxSpekObject.SelectedIndex
 
             txtSpekRekStunde.Text = reader("Rekh")
             txtSpekRekMinute.Text = reader("Rekm")
@@ -318,9 +312,6 @@ Partial Public Class Form1
             reader1 = cmd1.ExecuteReader()
             reader1.Read()
 
-            ' Stored so DBAnzeigenObserver can restore this selection after a reload.
-            SpekObserver = cbxSpekObserver.SelectedIndex
-
             txtSpekLongGrad.Text = reader1("Longg")
             txtSpekLongMinute.Text = reader1("Longm")
             txtSpekLongSekunde.Text = reader1("Longs")
@@ -342,9 +333,6 @@ Partial Public Class Form1
             con.Open()
             reader1 = cmd1.ExecuteReader()
             reader1.Read()
-
-            ' Stored so DBAnzeigenObserver can restore this selection after a reload.
-            TempObserver = cbxTempObserver.SelectedIndex
 
             txtTempLongGrad.Text = reader1("Longg")
             txtTempLongMinute.Text = reader1("Longm")

@@ -94,13 +94,6 @@ Partial Public Class Form1
     ''' </summary>
     Public minXIndex As Double
     Public maxXIndex As Double
-    ''' <summary>
-    ''' These Integers start at 0 until a selection sets them.
-    ''' </summary>
-    Public SpekObjekt As Integer                               'Spekobjekt angeklickt
-    Public TempObjekt As Integer                               'Temobjekt angeklickt
-    Public SpekObserver As Integer                             'Spekobserver angeklickt
-    Public TempObserver As Integer                             'Tempobserver angeklickt
 
     'cc mit Höhen trägt zur Kontrolle der Erstellung bei (Hüllenkreis kleinste x-Werte von cc (dem Template))
     Private LowLevel As Double                                  'Absy der Hüllenkreise
