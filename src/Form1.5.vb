@@ -609,9 +609,9 @@ Partial Public Class Form1
                 Me.Cursor = Cursors.Default
                 TabControl2.SelectedIndex = 0
                 cmdStop.BackColor = Color.OrangeRed
-                ' When calculation started this method, it runs on the Aufgabe thread, so this
-                ' aborts the batch itself. The ThreadAbortException is raised again at the end of
-                ' the Catch below, so no result is written and the remaining files are skipped.
+                ' calculation hands this method to the UI thread through Invoke, so this aborts
+                ' the Aufgabe thread waiting there: no result line is written for this file and
+                ' the remaining files are skipped.
                 Aufgabe.Abort()
 
             End If
