@@ -128,7 +128,7 @@ Partial Public Class Form1
             resolution = 0.001
         End If
     End Sub
-    Private Sub cmdSettings_Click(sender As Object, e As EventArgs) Handles cmdSettings.Click
+    Private Sub cmdParameters_Click(sender As Object, e As EventArgs) Handles cmdParameters.Click
         TabControl1.SelectedIndex = 2
     End Sub
 

@@ -234,7 +234,7 @@ Partial Public Class Form1
         reader1.Close()
     End Sub
 
-    Sub DBcmdOpenDatenbank_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpenSpekDaten.Click
+    Sub DBcmdOpenDatenbank_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpenDatabase.Click
         Dim dlg As New OpenFileDialog
 
         dlg.InitialDirectory = "C:\Eigene Dateien"
@@ -545,7 +545,7 @@ Partial Public Class Form1
         DBAnzeigenObserver()
     End Sub
 
-    Private Sub DBcmdEditObserer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSpekEditObserer.Click
+    Private Sub DBcmdEditObserver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSpekEditObserver.Click
         Try
             Dim ret As Integer
             con.Open()
@@ -572,7 +572,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub DBcmdEditObsererTemp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTempEditObserver.Click
+    Private Sub DBcmdEditObserverTemp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTempEditObserver.Click
         Try
             Dim ret As Integer
             con.Open()

@@ -44,7 +44,7 @@ Partial Class Form1
         Me.cbxSpekObserver = New System.Windows.Forms.ComboBox()
         Me.Label25 = New System.Windows.Forms.Label()
         Me.cmdSpekDeleteObserver = New System.Windows.Forms.Button()
-        Me.cmdSpekEditObserer = New System.Windows.Forms.Button()
+        Me.cmdSpekEditObserver = New System.Windows.Forms.Button()
         Me.cmdSpekAddObserver = New System.Windows.Forms.Button()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.Label13 = New System.Windows.Forms.Label()
@@ -85,7 +85,7 @@ Partial Class Form1
         Me.EingabeSpekDatum = New System.Windows.Forms.DateTimePicker()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.cmdOpenSpekDaten = New System.Windows.Forms.Button()
+        Me.cmdOpenDatabase = New System.Windows.Forms.Button()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
         Me.RadioButton2 = New System.Windows.Forms.RadioButton()
         Me.RadioButton1 = New System.Windows.Forms.RadioButton()
@@ -206,11 +206,11 @@ Partial Class Form1
         Me.cmdSaveResults = New System.Windows.Forms.Button()
         Me.cmdSaveProject = New System.Windows.Forms.Button()
         Me.cmdOpenProject = New System.Windows.Forms.Button()
-        Me.settings = New System.Windows.Forms.Button()
+        Me.cmdSettings = New System.Windows.Forms.Button()
         Me.cmdOpenSpectrum = New System.Windows.Forms.Button()
         Me.cmdOpenTemplate = New System.Windows.Forms.Button()
         Me.cmdStartCC = New System.Windows.Forms.Button()
-        Me.cmdSettings = New System.Windows.Forms.Button()
+        Me.cmdParameters = New System.Windows.Forms.Button()
         Me.cmdInfo = New System.Windows.Forms.Button()
         Me.ShapeContainer1 = New Microsoft.VisualBasic.PowerPacks.ShapeContainer()
         Me.LineShape3 = New Microsoft.VisualBasic.PowerPacks.LineShape()
@@ -440,7 +440,7 @@ Partial Class Form1
         Me.TabPage1.Controls.Add(Me.GroupBox3)
         Me.TabPage1.Controls.Add(Me.GroupBox2)
         Me.TabPage1.Controls.Add(Me.GroupBox1)
-        Me.TabPage1.Controls.Add(Me.cmdOpenSpekDaten)
+        Me.TabPage1.Controls.Add(Me.cmdOpenDatabase)
         Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
@@ -455,7 +455,7 @@ Partial Class Form1
         Me.GroupBox3.Controls.Add(Me.cbxSpekObserver)
         Me.GroupBox3.Controls.Add(Me.Label25)
         Me.GroupBox3.Controls.Add(Me.cmdSpekDeleteObserver)
-        Me.GroupBox3.Controls.Add(Me.cmdSpekEditObserer)
+        Me.GroupBox3.Controls.Add(Me.cmdSpekEditObserver)
         Me.GroupBox3.Controls.Add(Me.cmdSpekAddObserver)
         Me.GroupBox3.Controls.Add(Me.Label12)
         Me.GroupBox3.Controls.Add(Me.Label13)
@@ -517,16 +517,16 @@ Partial Class Form1
         Me.cmdSpekDeleteObserver.Text = "delete"
         Me.cmdSpekDeleteObserver.UseVisualStyleBackColor = False
         '
-        'cmdSpekEditObserer
+        'cmdSpekEditObserver
         '
-        Me.cmdSpekEditObserer.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.cmdSpekEditObserer.Location = New System.Drawing.Point(132, 135)
-        Me.cmdSpekEditObserer.Margin = New System.Windows.Forms.Padding(0)
-        Me.cmdSpekEditObserer.Name = "cmdSpekEditObserer"
-        Me.cmdSpekEditObserer.Size = New System.Drawing.Size(39, 23)
-        Me.cmdSpekEditObserer.TabIndex = 29
-        Me.cmdSpekEditObserer.Text = "edit"
-        Me.cmdSpekEditObserer.UseVisualStyleBackColor = False
+        Me.cmdSpekEditObserver.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.cmdSpekEditObserver.Location = New System.Drawing.Point(132, 135)
+        Me.cmdSpekEditObserver.Margin = New System.Windows.Forms.Padding(0)
+        Me.cmdSpekEditObserver.Name = "cmdSpekEditObserver"
+        Me.cmdSpekEditObserver.Size = New System.Drawing.Size(39, 23)
+        Me.cmdSpekEditObserver.TabIndex = 29
+        Me.cmdSpekEditObserver.Text = "edit"
+        Me.cmdSpekEditObserver.UseVisualStyleBackColor = False
         '
         'cmdSpekAddObserver
         '
@@ -910,16 +910,16 @@ Partial Class Form1
         Me.Label1.TabIndex = 4
         Me.Label1.Text = "Date:"
         '
-        'cmdOpenSpekDaten
+        'cmdOpenDatabase
         '
-        Me.cmdOpenSpekDaten.BackColor = System.Drawing.Color.Khaki
-        Me.cmdOpenSpekDaten.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.cmdOpenSpekDaten.Location = New System.Drawing.Point(8, 6)
-        Me.cmdOpenSpekDaten.Name = "cmdOpenSpekDaten"
-        Me.cmdOpenSpekDaten.Size = New System.Drawing.Size(97, 23)
-        Me.cmdOpenSpekDaten.TabIndex = 13
-        Me.cmdOpenSpekDaten.Text = "Open database"
-        Me.cmdOpenSpekDaten.UseVisualStyleBackColor = False
+        Me.cmdOpenDatabase.BackColor = System.Drawing.Color.Khaki
+        Me.cmdOpenDatabase.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.cmdOpenDatabase.Location = New System.Drawing.Point(8, 6)
+        Me.cmdOpenDatabase.Name = "cmdOpenDatabase"
+        Me.cmdOpenDatabase.Size = New System.Drawing.Size(97, 23)
+        Me.cmdOpenDatabase.TabIndex = 13
+        Me.cmdOpenDatabase.Text = "Open database"
+        Me.cmdOpenDatabase.UseVisualStyleBackColor = False
         '
         'TabPage2
         '
@@ -2232,11 +2232,11 @@ Partial Class Form1
         Me.Panel1.Controls.Add(Me.cmdSaveResults)
         Me.Panel1.Controls.Add(Me.cmdSaveProject)
         Me.Panel1.Controls.Add(Me.cmdOpenProject)
-        Me.Panel1.Controls.Add(Me.settings)
+        Me.Panel1.Controls.Add(Me.cmdSettings)
         Me.Panel1.Controls.Add(Me.cmdOpenSpectrum)
         Me.Panel1.Controls.Add(Me.cmdOpenTemplate)
         Me.Panel1.Controls.Add(Me.cmdStartCC)
-        Me.Panel1.Controls.Add(Me.cmdSettings)
+        Me.Panel1.Controls.Add(Me.cmdParameters)
         Me.Panel1.Controls.Add(Me.cmdInfo)
         Me.Panel1.Controls.Add(Me.ShapeContainer1)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
@@ -2303,16 +2303,16 @@ Partial Class Form1
         Me.cmdOpenProject.Text = "Open project"
         Me.cmdOpenProject.UseVisualStyleBackColor = False
         '
-        'settings
+        'cmdSettings
         '
-        Me.settings.BackColor = System.Drawing.Color.Khaki
-        Me.settings.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.settings.Location = New System.Drawing.Point(448, 4)
-        Me.settings.Name = "settings"
-        Me.settings.Size = New System.Drawing.Size(58, 23)
-        Me.settings.TabIndex = 20
-        Me.settings.Text = "Settings"
-        Me.settings.UseVisualStyleBackColor = False
+        Me.cmdSettings.BackColor = System.Drawing.Color.Khaki
+        Me.cmdSettings.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cmdSettings.Location = New System.Drawing.Point(448, 4)
+        Me.cmdSettings.Name = "cmdSettings"
+        Me.cmdSettings.Size = New System.Drawing.Size(58, 23)
+        Me.cmdSettings.TabIndex = 20
+        Me.cmdSettings.Text = "Settings"
+        Me.cmdSettings.UseVisualStyleBackColor = False
         '
         'cmdOpenSpectrum
         '
@@ -2350,16 +2350,16 @@ Partial Class Form1
         Me.cmdStartCC.Text = "Start CC"
         Me.cmdStartCC.UseVisualStyleBackColor = False
         '
-        'cmdSettings
+        'cmdParameters
         '
-        Me.cmdSettings.BackColor = System.Drawing.Color.Khaki
-        Me.cmdSettings.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.cmdSettings.Location = New System.Drawing.Point(205, 4)
-        Me.cmdSettings.Name = "cmdSettings"
-        Me.cmdSettings.Size = New System.Drawing.Size(103, 23)
-        Me.cmdSettings.TabIndex = 17
-        Me.cmdSettings.Text = "Parameters of CC"
-        Me.cmdSettings.UseVisualStyleBackColor = False
+        Me.cmdParameters.BackColor = System.Drawing.Color.Khaki
+        Me.cmdParameters.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cmdParameters.Location = New System.Drawing.Point(205, 4)
+        Me.cmdParameters.Name = "cmdParameters"
+        Me.cmdParameters.Size = New System.Drawing.Size(103, 23)
+        Me.cmdParameters.TabIndex = 17
+        Me.cmdParameters.Text = "Parameters of CC"
+        Me.cmdParameters.UseVisualStyleBackColor = False
         '
         'cmdInfo
         '

@@ -11,7 +11,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdAktivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdActivate.Click
+    Private Sub cmdActivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdActivate.Click
         Bereich()
 
         ToolStripStatusLabel6.Text = minX & " - " & maxX
@@ -208,7 +208,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub settings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles settings.Click
+    Private Sub cmdSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSettings.Click
         TabControl1.SelectedIndex = 3
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

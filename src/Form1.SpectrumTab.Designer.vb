@@ -11,7 +11,7 @@ Partial Class Form1
     Friend WithEvents cbxSpekObserver As System.Windows.Forms.ComboBox
     Friend WithEvents Label25 As System.Windows.Forms.Label
     Friend WithEvents cmdSpekDeleteObserver As System.Windows.Forms.Button
-    Friend WithEvents cmdSpekEditObserer As System.Windows.Forms.Button
+    Friend WithEvents cmdSpekEditObserver As System.Windows.Forms.Button
     Friend WithEvents cmdSpekAddObserver As System.Windows.Forms.Button
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label13 As System.Windows.Forms.Label
@@ -52,7 +52,7 @@ Partial Class Form1
     Friend WithEvents EingabeSpekDatum As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents cmdOpenSpekDaten As System.Windows.Forms.Button
+    Friend WithEvents cmdOpenDatabase As System.Windows.Forms.Button
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
     Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton

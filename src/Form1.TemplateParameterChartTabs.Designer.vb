@@ -73,7 +73,7 @@ Partial Class Form1
     Friend WithEvents Label23 As System.Windows.Forms.Label
     Friend WithEvents txtAusgabeRV As System.Windows.Forms.TextBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents settings As System.Windows.Forms.Button
+    Friend WithEvents cmdSettings As System.Windows.Forms.Button
     Friend WithEvents cmdOpenSpectrum As System.Windows.Forms.Button
     Friend WithEvents cmdOpenTemplate As System.Windows.Forms.Button
     Friend WithEvents cmdStartCC As System.Windows.Forms.Button

@@ -9,7 +9,7 @@ Partial Public Class Form1
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents cmdSettings As System.Windows.Forms.Button
+    Friend WithEvents cmdParameters As System.Windows.Forms.Button
     Friend WithEvents cmdInfo As System.Windows.Forms.Button
     ''' <summary>
     ''' The LineShape fields are drawn only while hosted in this ShapeContainer, so removing it

@@ -90,7 +90,7 @@ Public Class DatenbankTests
             Assert.Equal("53", S.F.txtTempLongMinute.Text)
 
             S.F.txtSpekLatSekunde.Text = "44"
-            S.Klick(S.F.cmdSpekEditObserer)
+            S.Klick(S.F.cmdSpekEditObserver)
             Assert.Equal("Datensatz geändert", S.Meldungen.Last())
             S.F.cbxTempObserver.Text = "Bamberg"
             S.F.txtTempLatSekunde.Text = "7"

@@ -50,7 +50,7 @@ Friend Class Sitzung
         Dim Datei As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".mdb")
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Datenbank.mdb"), Datei)
         Dateien(Datei)
-        Klick(F.cmdOpenSpekDaten)
+        Klick(F.cmdOpenDatabase)
     End Sub
 
     Public Sub Klick(Knopf As Button)

@@ -46,9 +46,9 @@ Public Class StartTests
     <Fact>
     Public Sub Knoepfe_wechseln_die_Tabs_und_Info_zeigt_die_Version()
         Using S As New Sitzung()
-            S.Klick(S.F.cmdSettings)
+            S.Klick(S.F.cmdParameters)
             Assert.Equal(2, S.F.TabControl1.SelectedIndex)
-            S.Klick(S.F.settings)
+            S.Klick(S.F.cmdSettings)
             Assert.Equal(3, S.F.TabControl1.SelectedIndex)
             Dim Vorher As Integer = S.Meldungen.Count
             S.Klick(S.F.cmdInfo)
