@@ -652,8 +652,8 @@ Partial Public Class Form1
         Dim Found1 As Integer
         Dim Found2 As Integer
 
-        Dim ReturnedText As Integer
-        Dim CatchedText As String
+        Dim Datumpos As Integer
+        Dim Ergebniszeile As String
 
         Dim DatumStr As String
         Dim ZeitStr As String
@@ -667,7 +667,7 @@ Partial Public Class Form1
         Dim ObjectFull As String
         Dim ObjectSimple As String
 
-        CatchedText = ""
+        Ergebniszeile = ""
 
         Dim words As String() = New String(-1) {}
 
@@ -688,24 +688,24 @@ Partial Public Class Form1
                 Found2 = Dateiname.IndexOf("2")
 
                 If Found1 = -1 Then
-                    ReturnedText = Found2
+                    Datumpos = Found2
                 ElseIf Found2 = -1 Then
-                    ReturnedText = Found1
+                    Datumpos = Found1
                 ElseIf Found1 < Found2 Then
-                    ReturnedText = Found1
+                    Datumpos = Found1
                 ElseIf Found1 > Found2 Then
-                    ReturnedText = Found2
+                    Datumpos = Found2
                 Else
-                    ReturnedText = -1
+                    Datumpos = -1
                 End If
 
                 ' If no digit is found, or the name is too short for the offsets, a Substring
                 ' throws. The empty Catch then lets the file be evaluated with the date and object
                 ' already in the form.
-                If ReturnedText > -1 Then
+                If Datumpos > -1 Then
 
-                    DatumStr = Dateiname.Substring(ReturnedText, 4) & "." & Dateiname.Substring(ReturnedText + 5, 2) & "." & Dateiname.Substring(ReturnedText + 8, 2)
-                    ZeitStr = Dateiname.Substring(ReturnedText + 11, 2) & ":" & Dateiname.Substring(ReturnedText + 14, 2) & ":" & Dateiname.Substring(ReturnedText + 17, 2)
+                    DatumStr = Dateiname.Substring(Datumpos, 4) & "." & Dateiname.Substring(Datumpos + 5, 2) & "." & Dateiname.Substring(Datumpos + 8, 2)
+                    ZeitStr = Dateiname.Substring(Datumpos + 11, 2) & ":" & Dateiname.Substring(Datumpos + 14, 2) & ":" & Dateiname.Substring(Datumpos + 17, 2)
 
                     EingabeSpekDatum.Value = DatumStr
                     EingabeSpekZeit.Text = ZeitStr
@@ -716,7 +716,7 @@ Partial Public Class Form1
                 ' third, and everything before the date. A later match in the list overrides an
                 ' earlier one.
                 ObjectFull = Dateiname.Substring(0, 3) & " " & Dateiname.Substring(3, 3)
-                ObjectSimple = Dateiname.Substring(0, ReturnedText)
+                ObjectSimple = Dateiname.Substring(0, Datumpos)
 
                 For j As Integer = 0 To ArrayName.Count - 1
 
@@ -749,8 +749,8 @@ Partial Public Class Form1
                                      End Sub))
 
             Invoke(New MethodInvoker(Sub()
-            Results(CatchedText)
-            txtResults.AppendText(CatchedText)
+            Results(Ergebniszeile)
+            txtResults.AppendText(Ergebniszeile)
 
             ToolStripStatusLabel2.Text = Dateiname
                                      End Sub))

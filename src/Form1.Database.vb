@@ -14,12 +14,12 @@ Partial Public Class Form1
         ' Plots the template spectrum, then tries to read the observation date, time and target
         ' from the file name. A failure inside either Try block only leaves the tab, the date
         ' fields or the target unchanged.
-        Dim Tagepos As Integer
-        Dim Monatspos As Integer
-        Dim k As Integer
+        Dim Pos1 As Integer
+        Dim Pos2 As Integer
+        Dim Datumpos As Integer
         ' Starts empty, so if plotting fails before the split, the second block throws on the
         ' index and is skipped as a whole.
-        Dim dateiname() As String = {}
+        Dim Pfadteile() As String = {}
 
         Datei.Text2Öffnen(FileT, xt, yt, Dezimalzeichen)
         ' GetUpperBound gives the last index, one less than the number of points. The plotting
@@ -50,8 +50,8 @@ Partial Public Class Form1
             TabControl1.SelectedIndex = 1
             ' Keeps only the part after the last backslash; it is shown in the status bar and
             ' parsed below.
-            dateiname = FileT.Split("\"c, "/"c)
-            ToolStripStatusLabel4.Text = (dateiname(dateiname.Count - 1))
+            Pfadteile = FileT.Split("\"c, "/"c)
+            ToolStripStatusLabel4.Text = (Pfadteile(Pfadteile.Count - 1))
             TabControl1.SelectedIndex = 1
 
 
@@ -60,47 +60,47 @@ Partial Public Class Form1
         End Try
 
         Try
-            Dim Filename As String = dateiname(dateiname.Count - 1)
+            Dim Filename As String = Pfadteile(Pfadteile.Count - 1)
             ' The date is taken to start at whichever of '1' or '2' occurs first in the name. -1
             ' means that character does not occur.
-            Tagepos = Filename.IndexOf("1")
-            Monatspos = Filename.IndexOf("2")
-            If Tagepos = -1 Then
-                k = Monatspos
-            ElseIf Monatspos = -1 Then
-                k = Tagepos
+            Pos1 = Filename.IndexOf("1")
+            Pos2 = Filename.IndexOf("2")
+            If Pos1 = -1 Then
+                Datumpos = Pos2
+            ElseIf Pos2 = -1 Then
+                Datumpos = Pos1
             Else
-                If Tagepos < Monatspos Then
-                    k = Tagepos
-                ElseIf Tagepos > Monatspos Then
-                    k = Monatspos
+                If Pos1 < Pos2 Then
+                    Datumpos = Pos1
+                ElseIf Pos1 > Pos2 Then
+                    Datumpos = Pos2
                 Else
-                    k = -1
+                    Datumpos = -1
                 End If
             End If
-            ' Expected layout from k is yyyy?MM?dd?HH?mm?ss: 19 characters, with any single
-            ' separator at k+4, k+7, k+10, k+13 and k+16. The name needs at least one character
-            ' before the date (k > 0) and one after it, which keeps every Substring below in
-            ' range. Example: k = 5 needs a name of 25 or more characters.
-            If Filename.Length > k + 19 And k > 0 Then
+            ' Expected layout from Datumpos is yyyy?MM?dd?HH?mm?ss: 19 characters, with any single
+            ' separator 4, 7, 10, 13 and 16 places after it. The name needs at least one character
+            ' before the date (Datumpos > 0) and one after it, which keeps every Substring below in
+            ' range. Example: Datumpos = 5 needs a name of 25 or more characters.
+            If Filename.Length > Datumpos + 19 And Datumpos > 0 Then
                 ' Every field must be numeric; otherwise the date and time controls keep their
                 ' previous values.
-                If IsNumeric(Filename.Substring(k, 4)) And IsNumeric(Filename.Substring(k + 5, 2)) And IsNumeric(Filename.Substring(k + 8, 2)) And IsNumeric(Filename.Substring(k + 11, 2)) And IsNumeric(Filename.Substring(k + 14, 2)) And IsNumeric(Filename.Substring(k + 17, 2)) Then
-                    Jahr = Filename.Substring(k, 4)
-                    Monat = Filename.Substring(k + 5, 2)
-                    Tage = Filename.Substring(k + 8, 2)
-                    Stunde = Filename.Substring(k + 11, 2)
-                    Minute = Filename.Substring(k + 14, 2)
-                    Sekunde = Filename.Substring(k + 17, 2)
+                If IsNumeric(Filename.Substring(Datumpos, 4)) And IsNumeric(Filename.Substring(Datumpos + 5, 2)) And IsNumeric(Filename.Substring(Datumpos + 8, 2)) And IsNumeric(Filename.Substring(Datumpos + 11, 2)) And IsNumeric(Filename.Substring(Datumpos + 14, 2)) And IsNumeric(Filename.Substring(Datumpos + 17, 2)) Then
+                    Jahr = Filename.Substring(Datumpos, 4)
+                    Monat = Filename.Substring(Datumpos + 5, 2)
+                    Tage = Filename.Substring(Datumpos + 8, 2)
+                    Stunde = Filename.Substring(Datumpos + 11, 2)
+                    Minute = Filename.Substring(Datumpos + 14, 2)
+                    Sekunde = Filename.Substring(Datumpos + 17, 2)
                     EingabeSpekDatum.Value = Jahr & "/" & Monat & "/" & Tage
                     EingabeSpekZeit.Value = Jahr & "/" & Monat & "/" & Tage & "," & Stunde & ":" & Minute & ":" & Sekunde
                 End If
             End If
             ' Two candidates for the target: the first six characters split 3+3 with a space, and
-            ' everything before the date. A name shorter than six characters, or k = -1, makes
-            ' Substring throw, and the lookup is skipped.
+            ' everything before the date. A name shorter than six characters, or Datumpos = -1,
+            ' makes Substring throw, and the lookup is skipped.
             Dim ObjektKurz As String = Filename.Substring(0, 3) & " " & Filename.Substring(3, 3)
-            Dim ObjektLang As String = Filename.Substring(0, k)
+            Dim ObjektLang As String = Filename.Substring(0, Datumpos)
 
             ' Compares against the list loaded from the database. If several entries match, the
             ' last one in list order sets the text.

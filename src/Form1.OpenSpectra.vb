@@ -10,11 +10,11 @@ Partial Public Class Form1
         Dim i, n, maxData, dataInterval As Integer
         ' Starts empty so that, if loading fails before the split, indexing it in the second block
         ' throws and its Catch skips date and object detection.
-        Dim array() As String = {}
+        Dim Pfadteile() As String = {}
         Dim FileNameFirst As String
-        Dim Object_with_1, Object_with_2, i1 As Integer
+        Dim Pos1, Pos2, i1 As Integer
         Dim Chartseries1, ChartSeries2 As Series
-        Dim lastSlash As Integer
+        Dim Datumpos As Integer
         Dim Object_Name_full, Object_Name_cut As String
 
 
@@ -55,10 +55,10 @@ Partial Public Class Form1
             For i = 0 To maxData
                 ChartSpektrum.Series("ChartSpektrumSeries1").Points.AddXY(xs(i * dataInterval), ys(i * dataInterval))
             Next i
-            array = SpekDateien(0).Split("\"c, "/"c)
+            Pfadteile = SpekDateien(0).Split("\"c, "/"c)
             ' The part after the last backslash is shown in the status bar and reused below for
             ' date and object parsing.
-            ToolStripStatusLabel2.Text = array(array.Count - 1)
+            ToolStripStatusLabel2.Text = Pfadteile(Pfadteile.Count - 1)
 
 
         Catch ex As Exception
@@ -71,42 +71,42 @@ Partial Public Class Form1
         Try
 
             'Beobachtungsdatum feststellen: Datum wird im sich im Dateinamen befinden
-            FileNameFirst = array(array.Count - 1)
+            FileNameFirst = Pfadteile(Pfadteile.Count - 1)
             ' The date is taken to start at the first '1' or '2' in the file name, which is where
-            ' the year begins. If neither character occurs, lastSlash ends as -1.
-            Object_with_1 = FileNameFirst.IndexOf("1")
-            Object_with_2 = FileNameFirst.IndexOf("2")
-            If Object_with_1 = -1 Then
-                lastSlash = Object_with_2
+            ' the year begins. If neither character occurs, Datumpos ends as -1.
+            Pos1 = FileNameFirst.IndexOf("1")
+            Pos2 = FileNameFirst.IndexOf("2")
+            If Pos1 = -1 Then
+                Datumpos = Pos2
             Else
-                If Object_with_2 = -1 Then
-                    lastSlash = Object_with_1
+                If Pos2 = -1 Then
+                    Datumpos = Pos1
                 Else
-                    If Object_with_1 < Object_with_2 Then
-                        lastSlash = Object_with_1
+                    If Pos1 < Pos2 Then
+                        Datumpos = Pos1
                     Else
 
-                        If Object_with_1 > Object_with_2 Then
-                            lastSlash = Object_with_2
+                        If Pos1 > Pos2 Then
+                            Datumpos = Pos2
                         Else
 
-                            lastSlash = -1
+                            Datumpos = -1
                         End If
                     End If
                 End If
             End If
 
-            ' The layout expected from lastSlash is YYYY?MM?DD?hh?mm?ss. Any single character may
+            ' The layout expected from Datumpos is YYYY?MM?DD?hh?mm?ss. Any single character may
             ' sit at offsets 4, 7, 10, 13 and 16. The length test makes sure the seconds at offset
             ' 17–18 fit. A date at position 0 is not parsed.
-            If FileNameFirst.Length > lastSlash + 19 And lastSlash > 0 Then
-                If IsNumeric(FileNameFirst.Substring(lastSlash, 4)) And IsNumeric(FileNameFirst.Substring(lastSlash + 5, 2)) And IsNumeric(FileNameFirst.Substring(lastSlash + 8, 2)) And IsNumeric(FileNameFirst.Substring(lastSlash + 11, 2)) And IsNumeric(FileNameFirst.Substring(lastSlash + 14, 2)) And IsNumeric(FileNameFirst.Substring(lastSlash + 17, 2)) Then
-                    Jahr = CInt(FileNameFirst.Substring(lastSlash, 4))
-                    Monat = CInt(FileNameFirst.Substring(lastSlash + 5, 2))
-                    Tage = CInt(FileNameFirst.Substring(lastSlash + 8, 2))
-                    Stunde = CInt(FileNameFirst.Substring(lastSlash + 11, 2))
-                    Minute = CInt(FileNameFirst.Substring(lastSlash + 14, 2))
-                    Sekunde = CInt(FileNameFirst.Substring(lastSlash + 17, 2))
+            If FileNameFirst.Length > Datumpos + 19 And Datumpos > 0 Then
+                If IsNumeric(FileNameFirst.Substring(Datumpos, 4)) And IsNumeric(FileNameFirst.Substring(Datumpos + 5, 2)) And IsNumeric(FileNameFirst.Substring(Datumpos + 8, 2)) And IsNumeric(FileNameFirst.Substring(Datumpos + 11, 2)) And IsNumeric(FileNameFirst.Substring(Datumpos + 14, 2)) And IsNumeric(FileNameFirst.Substring(Datumpos + 17, 2)) Then
+                    Jahr = CInt(FileNameFirst.Substring(Datumpos, 4))
+                    Monat = CInt(FileNameFirst.Substring(Datumpos + 5, 2))
+                    Tage = CInt(FileNameFirst.Substring(Datumpos + 8, 2))
+                    Stunde = CInt(FileNameFirst.Substring(Datumpos + 11, 2))
+                    Minute = CInt(FileNameFirst.Substring(Datumpos + 14, 2))
+                    Sekunde = CInt(FileNameFirst.Substring(Datumpos + 17, 2))
                     ' Date and time are built as text and parsed with CDate, so the parse follows
                     ' the current culture's date rules. An invalid month or day throws and is
                     ' caught below.
@@ -116,10 +116,10 @@ Partial Public Class Form1
             End If
 
             ' The first six characters become "ABC 123" style, for example "ABC123…" gives "ABC
-            ' 123". A name shorter than six characters, or lastSlash = -1 in the next line,
+            ' 123". A name shorter than six characters, or Datumpos = -1 in the next line,
             ' throws. The empty Catch then leaves cbxSpekObject unchanged.
             Object_Name_full = FileNameFirst.Substring(0, 3) + " " + FileNameFirst.Substring(3, 3)
-            Object_Name_cut = FileNameFirst.Substring(0, lastSlash)
+            Object_Name_cut = FileNameFirst.Substring(0, Datumpos)
 
             ' The loop never exits early, so the last matching entry in ArrayName decides the
             ' object. For each entry, the spaced six-character form is tried before the prefix up
