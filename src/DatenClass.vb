@@ -8,10 +8,9 @@ Public Class DatenClass
 #Region "Text"
 
     ''' <summary>
-    ''' On cancel dateiöffnen is left unchanged.
+    ''' On cancel Dateiname is left unchanged.
     ''' </summary>
-    Public Sub DateiÖffnen(ByRef dateiöffnen As String)
-        Dim daten As String
+    Public Sub DateiÖffnen(ByRef Dateiname As String)
         Dim Oeffnen As OpenFileDialog
         Oeffnen = New OpenFileDialog
         Oeffnen.InitialDirectory() = "C:\Eigene Dateien"
@@ -19,8 +18,7 @@ Public Class DatenClass
         Oeffnen.Title() = "Datei zum Öffnen auswählen"
 
         If Oeffnen.ShowDialog() = DialogResult.OK Then
-            daten = (Oeffnen.FileName)
-            dateiöffnen = daten
+            Dateiname = Oeffnen.FileName
         Else
             MessageBox.Show("Abbruch")
         End If

@@ -13,7 +13,6 @@ Partial Public Class Form1
         Dim Pfadteile() As String = {}
         Dim FileNameFirst As String
         Dim Pos1, Pos2, i1 As Integer
-        Dim Chartseries1, ChartSeries2 As Series
         Dim Datumpos As Integer
         Dim Object_Name_full, Object_Name_cut As String
 
@@ -43,12 +42,8 @@ Partial Public Class Form1
             End If
 
             ' Both series are cleared before plotting. Only Series1 is refilled here.
-            Chartseries1 = ChartSpektrum.Series("ChartSpektrumSeries1")
-            Chartseries1.Points.Clear()
-            Chartseries1 = Nothing
-            ChartSeries2 = ChartSpektrum.Series("ChartSpektrumSeries2")
-            ChartSeries2.Points.Clear()
-            ChartSeries2 = Nothing
+            ChartSpektrum.Series("ChartSpektrumSeries1").Points.Clear()
+            ChartSpektrum.Series("ChartSpektrumSeries2").Points.Clear()
 
             ' The loop is inclusive, so up to maxData + 1 points are added. When n is at most
             ' 100,000, every sample is plotted.

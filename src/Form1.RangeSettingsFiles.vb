@@ -288,8 +288,6 @@ Partial Public Class Form1
 
             ChkAdvanced.Checked = My.Settings.chkAdvanced
 
-            Dim i As Integer
-            i = TabControl1.SelectedIndex
             TabControl1.SelectedIndex = 0
 
             ToolStripStatusLabel6.Text = txtFromSpectralRegion.Text & " - " & txtToSpectralRegion.Text
@@ -573,24 +571,21 @@ Partial Public Class Form1
     End Sub
 
     Private Sub cmdSaveSpectrum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveSpectrum.Click
-        Dim enlage As Double = TabControl2.Width
-        ChartSpektrum.Width = enlage - 20
+        ChartSpektrum.Width = TabControl2.Width - 20
         SaveChart(ChartSpektrum)
     End Sub
     Private Sub cmdSaveFunction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveFunction.Click
-        Dim enlage As Double = TabControl2.Width
-        ChartCC.Width = enlage - 20
+        ChartCC.Width = TabControl2.Width - 20
         SaveChart(ChartCC)
     End Sub
     ''' <summary>
-    ''' Chartname is late bound, so any object that has SaveImage(String, ImageFormat) is accepted.
-    ''' FilterIndex holds the chosen file name.
+    ''' ChartControl is late bound, so any object that has SaveImage(String, ImageFormat) is
+    ''' accepted.
     ''' </summary>
-    Public Sub SaveChart(ByVal Chartname As Object)
+    Public Sub SaveChart(ByVal ChartControl As Object)
 
         Dim sfdSaveChart As New SaveFileDialog
         Dim Filename As String = ""
-        Dim FilterIndex As String = "0"
 
         Try
 
@@ -599,7 +594,7 @@ Partial Public Class Form1
             sfdSaveChart.Title = "Datei zum Öffnen auswählen"
 
             If sfdSaveChart.ShowDialog() = DialogResult.OK Then
-                FilterIndex = sfdSaveChart.FileName
+                Filename = sfdSaveChart.FileName
             Else
                 MessageBox.Show("Abbruch")
                 Exit Sub
@@ -609,16 +604,16 @@ Partial Public Class Form1
             ' JPEG, 2 GIF, 3 TIFF, 4 BMP. Reordering the filter means reordering these cases.
             Select Case sfdSaveChart.FilterIndex
                 Case 1
-                    Chartname.SaveImage(FilterIndex, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    ChartControl.SaveImage(Filename, System.Drawing.Imaging.ImageFormat.Jpeg)
 
                 Case 2
-                    Chartname.SaveImage(FilterIndex, System.Drawing.Imaging.ImageFormat.Gif)
+                    ChartControl.SaveImage(Filename, System.Drawing.Imaging.ImageFormat.Gif)
 
                 Case 3
-                    Chartname.SaveImage(FilterIndex, System.Drawing.Imaging.ImageFormat.Tiff)
+                    ChartControl.SaveImage(Filename, System.Drawing.Imaging.ImageFormat.Tiff)
 
                 Case 4
-                    Chartname.SaveImage(FilterIndex, System.Drawing.Imaging.ImageFormat.Bmp)
+                    ChartControl.SaveImage(Filename, System.Drawing.Imaging.ImageFormat.Bmp)
 
             End Select
         Catch ex As Exception
