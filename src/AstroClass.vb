@@ -79,7 +79,7 @@ Public Class AstroClass
         ' exact in Single while JD is below 4194304.
         JD0 = Int(JD) + 0.5
         E = 2 * Math.PI * (JD - JD0)
-        T = (JD0 - 2415020) / 36525
+        T = (JD0 - T0) / JUL
         S = 1.739935934667999 + 628.3319509909095 * T + 0.0000067558786462613842 * T * T
         GMST = S
         S = S Mod (2 * Math.PI)
@@ -232,7 +232,7 @@ Public Class AstroClass
     ''' then into the frame of the lunar orbit with node CAPSOM and inclination SI.
     ''' </summary>
     Public Function Lunar(ByVal JD As Double, ByVal ra As Double, ByVal dec As Double) As Double
-        Dim T As Double = (JD - 2415020) / 36525
+        Dim T As Double = (JD - T0) / JUL
         Dim OB As Double = 23.452294 - (T * (0.0130125 + (T * (0.00000164 - T * 0.000000503))))
         Dim CAPSOM As Double = 259.183275 - (T * (1934.142008 + T * (0.002078 + T * 0.000002)))
         ' Both longitudes are reckoned from the node by subtracting CAPSOM.
@@ -320,7 +320,7 @@ Public Class AstroClass
     ''' 365.24219572 + 1900 ≈ 2000.0013.
     ''' </summary>
     Function Epoch(ByVal JD) As Double
-        Return (((JD - 2415020) - 0.313) / 365.24219572) + 1900
+        Return (((JD - T0) - 0.313) / 365.24219572) + 1900
     End Function
     ''' <summary>
     ''' T1 and T2 are epochs in years, as from Epoch. M must be a 3×3 array and is filled row by
