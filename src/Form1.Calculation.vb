@@ -143,8 +143,8 @@ Partial Public Class Form1
         Dim xTemp() As Double
         Dim delta As Double
 
-        Dim reglage As Integer
-        Dim WortbereichHV As Integer
+        Dim maxVerschiebung As Integer
+        Dim Fensterende As Integer
 
         Dim bereichry As Integer
         Dim xryscc() As Double
@@ -158,13 +158,13 @@ Partial Public Class Form1
         Dim jkorrMW As Double
         Dim kreuzcorr() As Double
 
-        Dim sigmasumteilSpek() As Double
-        Dim sigmasumteilTemplate() As Double
+        Dim MittelwertSpek() As Double
+        Dim sigmasumSpek() As Double
         Dim sigmasum As Double
 
-        Dim xscc() As Double
+        Dim RVGitter() As Double
 
-        Dim uebertragungsfunktion As Double
+        Dim halbeSpanne As Double
 
         Dim maxAnzahlstellen As Integer
 
@@ -240,34 +240,34 @@ Partial Public Class Form1
         End If
         '######## Mittelwert Template ###################################################################
 
-        reglage = 2 * bereichry
+        maxVerschiebung = 2 * bereichry
         ' This is the window length minus one. The grid's last index must be at least 2 *
         ' bereichry, otherwise the windows below are empty or the ReDim fails.
-        WortbereichHV = stützstelle.GetUpperBound(0) - reglage
-        ReDim bereichrytcc2(WortbereichHV)
-        ReDim bereichryscc2(WortbereichHV)
-        ReDim sigmasumteilTemplate(reglage)
-        ReDim kreuzcorr(reglage)
-        ReDim sigmasumteilSpek(reglage)
-        ReDim bereichrytcc3(WortbereichHV)
-        ReDim bereichryscc3(WortbereichHV)
+        Fensterende = stützstelle.GetUpperBound(0) - maxVerschiebung
+        ReDim bereichrytcc2(Fensterende)
+        ReDim bereichryscc2(Fensterende)
+        ReDim sigmasumSpek(maxVerschiebung)
+        ReDim kreuzcorr(maxVerschiebung)
+        ReDim MittelwertSpek(maxVerschiebung)
+        ReDim bereichrytcc3(Fensterende)
+        ReDim bereichryscc3(Fensterende)
 
         ' The template window is fixed in the middle, leaving bereichry samples on each side for
         ' the spectrum window to shift into.
-        For j As Integer = bereichry To bereichry + WortbereichHV
+        For j As Integer = bereichry To bereichry + Fensterende
             bereichrytcc2(j - bereichry) = xrytcc(j)
         Next
 
         jkorrMW = Mat.Mittelwert(bereichrytcc2)
         ' Korrelationsnenner rechts
 
-        For grad As Integer = 0 To WortbereichHV
-            bereichrytcc3(grad) = bereichrytcc2(grad) - jkorrMW
+        For k As Integer = 0 To Fensterende
+            bereichrytcc3(k) = bereichrytcc2(k) - jkorrMW
 
 
             ' bereichryscc3 is reused here for the squared template deviations. Their root sum is
             ' the template half of the denominator and is the same for every lag.
-            bereichryscc3(grad) = bereichrytcc3(grad) ^ 2
+            bereichryscc3(k) = bereichrytcc3(k) ^ 2
         Next
 
         ' Summe bilden
@@ -280,43 +280,43 @@ Partial Public Class Form1
 
         ' Each lag jScc takes the spectrum window starting at jScc and gets its own mean, so the
         ' coefficient is a Pearson correlation per lag.
-        For jScc As Integer = 0 To reglage
+        For jScc As Integer = 0 To maxVerschiebung
 
             ' Bereichsbildung des unteren Arms
 
-            For var As Integer = 0 To WortbereichHV
+            For var As Integer = 0 To Fensterende
                 bereichryscc2(var) = xryscc(var + jScc)
             Next
 
             ' Mittelwert
 
-            sigmasumteilSpek(jScc) = Mat.Mittelwert(bereichryscc2)
+            MittelwertSpek(jScc) = Mat.Mittelwert(bereichryscc2)
 
         Next
 
         ' Umrechnung der Pixel in m/s-Werte
-        cc = New Double(reglage) {}
-        RV = New Double(reglage) {}
+        cc = New Double(maxVerschiebung) {}
+        RV = New Double(maxVerschiebung) {}
 
         ' Bilden der Kreuzkorrelation
 
-        For jScc As Integer = 0 To reglage
+        For jScc As Integer = 0 To maxVerschiebung
 
-            For Tcc As Integer = 0 To WortbereichHV
+            For Tcc As Integer = 0 To Fensterende
                 ' kreuzcorr starts at zero from its ReDim, so each lag sums only its own products.
-                kreuzcorr(jScc) = kreuzcorr(jScc) + (bereichrytcc2(Tcc) - jkorrMW) * (xryscc(Tcc + jScc) - sigmasumteilSpek(jScc))
-                sigmasumteilTemplate(jScc) = sigmasumteilTemplate(jScc) + (xryscc(Tcc + jScc) - sigmasumteilSpek(jScc)) ^ 2
+                kreuzcorr(jScc) = kreuzcorr(jScc) + (bereichrytcc2(Tcc) - jkorrMW) * (xryscc(Tcc + jScc) - MittelwertSpek(jScc))
+                sigmasumSpek(jScc) = sigmasumSpek(jScc) + (xryscc(Tcc + jScc) - MittelwertSpek(jScc)) ^ 2
             Next
 
-            sigmasumteilTemplate(jScc) = Math.Sqrt(sigmasumteilTemplate(jScc))
+            sigmasumSpek(jScc) = Math.Sqrt(sigmasumSpek(jScc))
             ' The result lies between -1 and 1. A spectrum window with no variation, as clamping
             ' to LowLevel or HighLevel can produce, gives a zero denominator. That yields Infinity
             ' or NaN, not an exception.
-            cc(jScc) = kreuzcorr(jScc) / (sigmasum * sigmasumteilTemplate(jScc))
+            cc(jScc) = kreuzcorr(jScc) / (sigmasum * sigmasumSpek(jScc))
 
         Next
 
-        For i As Integer = 0 To reglage
+        For i As Integer = 0 To maxVerschiebung
             ' Lag bereichry is zero shift, so RV runs symmetrically from -bereichry to +bereichry
             ' steps. For example, 3 steps past centre with delta 0.00001 give 0.00003 times
             ' Lichtgeschwindigkeit.
@@ -327,34 +327,34 @@ Partial Public Class Form1
 
         Auflösung()
 
-        Dim xscc1() As Double
-        ReDim xscc1(reglage)
+        Dim RVAchse() As Double
+        ReDim RVAchse(maxVerschiebung)
 
-        For i As Integer = 0 To reglage
-            ' RV is symmetric, so adding RV(reglage) makes the axis start at zero and end at twice
-            ' the one-sided range.
-            xscc1(i) = RV(i) + RV(reglage)
+        For i As Integer = 0 To maxVerschiebung
+            ' RV is symmetric, so adding RV(maxVerschiebung) makes the axis start at zero and end
+            ' at twice the one-sided range.
+            RVAchse(i) = RV(i) + RV(maxVerschiebung)
 
         Next
 
         ' This is the number of output steps across the full span. A span from -50 to 50 at
         ' resolution 0.1 gives 1000, so the fine grid has 1001 points.
         maxAnzahlstellen = Math.Truncate((RV(RV.GetUpperBound(0)) - RV(0)) / resolution)
-        ReDim xscc(maxAnzahlstellen)
+        ReDim RVGitter(maxAnzahlstellen)
 
         For i As Integer = 0 To maxAnzahlstellen
-            xscc(i) = xscc1(0) + i * resolution
+            RVGitter(i) = RVAchse(0) + i * resolution
         Next
 
-        Mat.cspline(xscc1, cc, xscc, splinex, spliney)
+        Mat.cspline(RVAchse, cc, RVGitter, splinex, spliney)
 
         ' Half the end of the zero-based axis is the one-sided range; subtracting it brings zero
         ' shift back to the centre.
-        uebertragungsfunktion = splinex(maxAnzahlstellen) / 2
+        halbeSpanne = splinex(maxAnzahlstellen) / 2
 
 
         For j As Integer = 0 To maxAnzahlstellen
-            splinex(j) = splinex(j) - uebertragungsfunktion
+            splinex(j) = splinex(j) - halbeSpanne
         Next
 
         ' localmax starts at 0, so if no coefficient is positive the position stays 0 and the edge
