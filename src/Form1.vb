@@ -126,20 +126,20 @@ Partial Public Class Form1
     'variablen für Einlesen von Daten
     Private Dateiname As String
     ''' <summary>
-    ''' Anzahl is kept apart from any list of observers, so it has to be updated together with that
-    ''' list.
+    ''' The last index of the spectrum files of the running batch: calculation sets it, and Sort
+    ''' sizes its copy of the result lines by it.
     ''' </summary>
-    Private Anzahl As Integer                                   'Anzahl der Observer
+    Private Anzahl As Integer
 
     'Zeitvariablen
     Private Jahr As Integer
+    Private Monat As Integer
+    Private Tage As Integer
+    Private Stunde As Integer
     ''' <summary>
     ''' A field named Minute hides the Visual Basic Minute function inside this class. An
     ''' unqualified Minute(...) here refers to the field, not to DateAndTime.Minute.
     ''' </summary>
-    Private Monat As Integer
-    Private Tage As Integer
-    Private Stunde As Integer
     Private Minute As Integer
     Private Sekunde As Integer
     Private Dezimalzeichen As String                            'Dezimalzeichen des Rechners
