@@ -98,7 +98,7 @@ Public Class AstroClass
     Private Sub Koordinaten(ByVal JD, ByVal F) 'F = -0.5 bzw. +0.5 für v Bestimmung
 
         'Berechnung des Jahresbruches
-        Dim T0tr, e, Eps, Le, L, R As Double
+        Dim MittlereAnomalie, e, Eps, Le, L, R As Double
         Dim T As Double
         T = ((JD + F) - T0) / JUL
         L = (279.69668 + 36000.76892 * T + 0.0003025 * (T ^ 2)) Mod 360 'geometrische mittlere Länge der Sonne
@@ -110,16 +110,16 @@ Public Class AstroClass
             L = L
         End If
 
-        T0tr = (358.47583 + 35999.04975 * T - 0.00015 * (T ^ 2) - 0.0000033 * (T ^ 3)) Mod 360 'mittlere Anomalie der Sonne
-        If T0tr < 0 Then
-            T0tr += 360
+        MittlereAnomalie = (358.47583 + 35999.04975 * T - 0.00015 * (T ^ 2) - 0.0000033 * (T ^ 3)) Mod 360 'mittlere Anomalie der Sonne
+        If MittlereAnomalie < 0 Then
+            MittlereAnomalie += 360
         Else
-            T0tr = T0tr
+            MittlereAnomalie = MittlereAnomalie
         End If
 
         e = 0.01675104 - 0.0000418 * T - 0.000000126 * (T ^ 3) 'Exzentrizitätsfaktor
         Dim P As Double
-        P = (1.91946 - 0.004789 * T - 0.000014 * (T ^ 2)) * Math.Sin(Mat.Rad(T0tr)) + (0.020094 - 0.0001 * T) * Math.Sin(Mat.Rad(2 * T0tr)) + 0.000293 * Math.Sin(Mat.Rad(3 * T0tr)) 'Mittelpunktsgleichung in Grad
+        P = (1.91946 - 0.004789 * T - 0.000014 * (T ^ 2)) * Math.Sin(Mat.Rad(MittlereAnomalie)) + (0.020094 - 0.0001 * T) * Math.Sin(Mat.Rad(2 * MittlereAnomalie)) + 0.000293 * Math.Sin(Mat.Rad(3 * MittlereAnomalie)) 'Mittelpunktsgleichung in Grad
         ' P is only a few degrees. The extra 360 is removed by the Mod in the true longitude, and
         ' sines and cosines ignore it.
         If P < 0 Then
@@ -130,7 +130,7 @@ Public Class AstroClass
         Le = (L + P) Mod 360 'Wahre Länge
 
         Dim An As Double
-        An = (T0tr + P) Mod 360 'wahre Anomalie
+        An = (MittlereAnomalie + P) Mod 360 'wahre Anomalie
 
         ' Ellipse radius a(1 - e²)/(1 + e cos v) with the true anomaly v.
         R = (1.0000002 * (1 - (e ^ 2))) / (1 + e * Math.Cos(Mat.Rad(An))) 'Entfernung zur Erd in AE
@@ -269,7 +269,7 @@ Public Class AstroClass
     ''' </summary>
     Function HJD(ByVal JD, ByVal Rektaszension, ByVal Deklination) As Double
 
-        Dim T0tr, e, Eps, Le, L, R As Double
+        Dim MittlereAnomalie, e, Eps, Le, L, R As Double
         Dim T As Double
         'Berechnung des Jahresbruches
 
@@ -281,16 +281,16 @@ Public Class AstroClass
             L = L
         End If
 
-        T0tr = (358.47583 + 35999.04975 * T - 0.00015 * (T ^ 2) - 0.0000033 * (T ^ 3)) Mod 360 'mittlere Anomalie der Sonne
-        If T0tr < 0 Then
-            T0tr += 360
+        MittlereAnomalie = (358.47583 + 35999.04975 * T - 0.00015 * (T ^ 2) - 0.0000033 * (T ^ 3)) Mod 360 'mittlere Anomalie der Sonne
+        If MittlereAnomalie < 0 Then
+            MittlereAnomalie += 360
         Else
-            T0tr = T0tr
+            MittlereAnomalie = MittlereAnomalie
         End If
 
         e = 0.01675104 - 0.0000418 * T - 0.000000126 * (T ^ 3) 'Exzentrizitätsfaktor
         Dim P As Double
-        P = (1.91946 - 0.004789 * T - 0.000014 * (T ^ 2)) * Math.Sin(Mat.Rad(T0tr)) + (0.020094 - 0.0001 * T) * Math.Sin(Mat.Rad(2 * T0tr)) + 0.000293 * Math.Sin(Mat.Rad(3 * T0tr)) 'Mittelpunktsgleichung in grad
+        P = (1.91946 - 0.004789 * T - 0.000014 * (T ^ 2)) * Math.Sin(Mat.Rad(MittlereAnomalie)) + (0.020094 - 0.0001 * T) * Math.Sin(Mat.Rad(2 * MittlereAnomalie)) + 0.000293 * Math.Sin(Mat.Rad(3 * MittlereAnomalie)) 'Mittelpunktsgleichung in grad
         If P < 0 Then
             P += 360
         Else
@@ -299,7 +299,7 @@ Public Class AstroClass
         Le = (L + P) Mod 360 'Wahre Länge
 
         Dim An As Double
-        An = (T0tr + P) Mod 360 'wahre Anomalie
+        An = (MittlereAnomalie + P) Mod 360 'wahre Anomalie
 
         R = (1.0000002 * (1 - (e ^ 2))) / (1 + e * Math.Cos(Mat.Rad(An))) 'Entfernung zur Erd in AE
         Eps = 23.452294 - 0.0130125 * T - 0.00000164 * (T ^ 2) + 0.000000503 * (T ^ 3) 'Schiefe der Ekliptik

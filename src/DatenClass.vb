@@ -127,7 +127,7 @@ Public Class DatenClass
         Dim zeile As String
         Dim temp As String = Nothing
         Dim spalten() As String
-        Dim datei() As String = {0}
+        Dim zeilen() As String = {0}
         Oeffnen = New OpenFileDialog
         Oeffnen.InitialDirectory() = "C:\Eigene Dateien"
         Oeffnen.Filter() = "Datei (*.txt; *dat)|*.txt;*.dat"
@@ -152,19 +152,19 @@ Public Class DatenClass
             temp = temp.TrimStart 'Whitespaces sowie CR und LF
             temp = temp.TrimEnd 'am Anfang und am Ende entfernen
             ' Split on LF only; the CR of CRLF endings is removed by the per-line Trim.
-            datei = temp.Split(vbLf)
-            n = datei.GetLength(0) - 1
+            zeilen = temp.Split(vbLf)
+            n = zeilen.GetLength(0) - 1
             ' Zeilen trimmen (von Whitespaces befreien)
             For i = 0 To n
-                zeile = datei(i)
-                datei(i) = zeile.Trim
+                zeile = zeilen(i)
+                zeilen(i) = zeile.Trim
             Next
             ' ReDim replaces the caller's array. If a later line fails, x keeps this array with
             ' zeros from that line on.
             ReDim x(n)
             For i = 0 To n 'Dimensionen
                 'zeile in einzelne Spalten splitten
-                zeile = datei(i)
+                zeile = zeilen(i)
                 ' Split() breaks at any whitespace. After Trim the first entry is non-empty unless
                 ' the line is blank.
                 spalten = zeile.Split()
@@ -185,7 +185,7 @@ Public Class DatenClass
         Dim zeile As String
         Dim temp As String = Nothing
         Dim spalten() As String
-        Dim datei() As String = {0}
+        Dim zeilen() As String = {0}
 
         Try
             myreader = New StreamReader(File)
@@ -194,17 +194,17 @@ Public Class DatenClass
             myreader.Close()
             temp = temp.TrimStart 'Whitespaces sowie CR und LF
             temp = temp.TrimEnd 'am Anfang und am Ende entfernen
-            datei = temp.Split(vbLf)
-            n = datei.GetLength(0) - 1
+            zeilen = temp.Split(vbLf)
+            n = zeilen.GetLength(0) - 1
             ' Zeilen trimmen (von Whitespaces befreien)
             For i = 0 To n
-                zeile = datei(i)
-                datei(i) = zeile.Trim
+                zeile = zeilen(i)
+                zeilen(i) = zeile.Trim
             Next
             ReDim x(n), y(n)
             For i = 0 To n 'Dimensionen
                 'zeile in einzelne Spalten splitten
-                zeile = datei(i) 'i-te Reihe
+                zeile = zeilen(i) 'i-te Reihe
                 zeile = zeile.Replace(";", " ") 'Semikolons durch Leerzeichen ersetzen
                 If zeichen = "." Then  'Kommas durch Punkt ersetzen
                     zeile = zeile.Replace(",", ".")

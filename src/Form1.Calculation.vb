@@ -407,7 +407,7 @@ Partial Public Class Form1
         Dim Ber_corr_template As Double
         Dim Ber_rv_template As Double
 
-        Dim Ber_epoch As Double
+        Dim Ber_lunar As Double
 
         Dim Ber_orbit As Double
         Dim Ber_rot As Double
@@ -433,13 +433,13 @@ Partial Public Class Form1
             ' RA and declination are entered for equinox 2000 and precessed to the observation
             ' date. The three velocity terms use the precessed values.
             Astro.PreCorr(2000, Astro.Epoch(Ber_datum), Ber_RA, Ber_Dek, pc_RA, pc_Dek)       ' Präzessionskorektur; RA, Dek,
-            Ber_epoch = Astro.Lunar(Ber_datum, pc_RA, pc_Dek)                            ' Lunar Berichtigung
+            Ber_lunar = Astro.Lunar(Ber_datum, pc_RA, pc_Dek)                            ' Lunar Berichtigung
             Ber_orbit = Astro.Orbit(Ber_datum, pc_RA, pc_Dek)                            ' Orbital
             Ber_rot = Astro.Rot(Ber_datum, Ber_Lat, Ber_Long, pc_Dek, pc_RA)          ' Rotation
 
             ' If any input above fails to parse, Ber_corr_spec stays 0 and the calculation still
             ' goes on with it.
-            Ber_corr_spec = Math.Round((Ber_orbit + Ber_rot + Ber_epoch), 3)    ' Addieren der drei Geschwindigkeiten
+            Ber_corr_spec = Math.Round((Ber_orbit + Ber_rot + Ber_lunar), 3)    ' Addieren der drei Geschwindigkeiten
             txtCorrSpec.Text = Ber_corr_spec
             txtAusgabeHJD.Text = Math.Round(Astro.HJD(Ber_datum, pc_RA, pc_Dek), 5)   ' Heliosentrischer Julianischer Datum
         Catch ex As Exception
@@ -456,10 +456,10 @@ Partial Public Class Form1
                 Ber_Dek = Mat.GradRad(txtTempDekGrad.Text, txtTempDekMinute.Text, txtTempDekSekunde.Text)
                 Ber_RA = Mat.StundeRad(txtTempRekStunde.Text, txtTempRekMinute.Text, txtTempRekSekunde.Text)
                 Astro.PreCorr(2000, Astro.Epoch(Ber_datum), Ber_RA, Ber_Dek, pc_RA, pc_Dek)
-                Ber_epoch = Astro.Lunar(Ber_datum, pc_RA, pc_Dek)
+                Ber_lunar = Astro.Lunar(Ber_datum, pc_RA, pc_Dek)
                 Ber_orbit = Astro.Orbit(Ber_datum, pc_RA, pc_Dek)
                 Ber_rot = Astro.Rot(Ber_datum, Ber_Lat, Ber_Long, pc_Dek, pc_RA)
-                Ber_corr_template = Math.Round((Ber_orbit + Ber_rot + Ber_epoch), 3)
+                Ber_corr_template = Math.Round((Ber_orbit + Ber_rot + Ber_lunar), 3)
                 txtCorrTemplate.Text = Ber_corr_template
 
             Catch ex As Exception
