@@ -1,5 +1,4 @@
 Imports System.Math
-Imports System.Windows.Forms.DataVisualization.Charting
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
